@@ -42,5 +42,48 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("")> _
+        Public Property MP3Path() As String
+            Get
+                Return CType(Me("MP3Path"), String)
+            End Get
+            Set
+                Me("MP3Path") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("False")> _
+        Public Property SubFolder() As Boolean
+            Get
+                Return CType(Me("SubFolder"), Boolean)
+            End Get
+            Set
+                Me("SubFolder") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("False")> _
+        Public Property Thorough() As Boolean
+            Get
+                Return CType(Me("Thorough"), Boolean)
+            End Get
+            Set
+                Me("Thorough") = value
+            End Set
+        End Property
     End Class
+End Namespace
+
+Namespace My
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
+    Friend Module MySettingsProperty
+
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")> _
+        Friend ReadOnly Property Settings() As Global.MP3Quiz.My.MySettings
+            Get
+                Return Global.MP3Quiz.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace
