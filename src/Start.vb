@@ -323,11 +323,11 @@ Public Class Start
             MsgBox("Highlight Player names before pressing Remove.", MsgBoxStyle.Information, "No Players Selected...")
             Exit Sub
         End If
-        ' The list allows several selections, so items are removed one at a time until none are
-        ' selected.
-        Do While ListBox1.SelectedItems.Count > 0
-            ListBox1.Items.Remove(ListBox1.SelectedItem)
-        Loop
+        ' The list allows several selections; they are copied first, as removing an item clears
+        ' the selection under Mono.
+        For Each selected As Object In ListBox1.SelectedItems.Cast(Of Object)().ToArray()
+            ListBox1.Items.Remove(selected)
+        Next
     End Sub
 
     Private Sub TextBox5_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox5.KeyDown
