@@ -9,12 +9,13 @@ Namespace Global.IrrKlang
 
     Public Class ISoundEngine
         Public Function Play2D(ByVal soundFileName As String, ByVal playLooped As Boolean, ByVal startPaused As Boolean, ByVal mode As StreamMode, ByVal enableSoundEffects As Boolean) As ISound
+            Dim decoder As NLayer.MpegFile = Nothing
             Try
-                Dim sound As New ISound(New NLayer.MpegFile(soundFileName))
+                decoder = New NLayer.MpegFile(soundFileName)
                 Dim samples(1151) As Single
-                sound.Finished = sound.decoder.ReadSamples(samples, 0, samples.Length) = 0
-                Return sound
+                Return New ISound(decoder) With {.Finished = decoder.ReadSamples(samples, 0, samples.Length) = 0}
             Catch ex As Exception
+                If decoder IsNot Nothing Then decoder.Dispose()
                 Return Nothing
             End Try
         End Function
