@@ -47,7 +47,7 @@ Public Class Start
         If (Questions.Length / 3) < questions_and_answers Then
             ' Whole questions per player the good tracks allow: 30 tracks for 2 players is 30 / 4
             ' / 2 = 3.75, shown as 3.
-            testme = (Questions.Length / 3) / 4 / (Team.Length / 3)
+            testme = ((Questions.Length / 3) / 4 / (Team.Length / 3)).ToString(Globalization.CultureInfo.InvariantCulture)
             ' Drops everything after the decimal point.
             If testme.Contains(".") Then : testme = Mid(testme, 1, InStr(1, testme, ".", CompareMethod.Text) - 1) : End If
             Dim alertmsg As String = ""
