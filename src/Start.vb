@@ -23,7 +23,7 @@ Public Class Start
         questions_per_team = CInt(TextBox6.Text)
         ' Room for 100 names (index 0 to 99); rows are 0 name, 1 score, 2 temporary score.
         ReDim Team(2, 99) 'Dim array
-        For i As Object = 0 To ListBox1.Items.Count - 1
+        For i As Integer = 0 To ListBox1.Items.Count - 1
             Team(0, i) = ListBox1.Items(i) ' Team Name
             Team(1, i) = "0" 'Player Score
             Team(2, i) = "0" 'Player Tempory score (during the midst of the quiz)
@@ -84,7 +84,7 @@ Public Class Start
         If Not MP3sSelectedAlready Then 'for when we are repopulating or moving on to a new team
             ReDim mp3array(99999)
             foundcnt = 0
-            Dim srch As Object = ""
+            Dim srch As FileIO.SearchOption
             If SubFolder = True Then : srch = FileIO.SearchOption.SearchAllSubDirectories : End If
             If SubFolder = False Then : srch = FileIO.SearchOption.SearchTopLevelOnly : End If
             For Each foundFile As String In My.Computer.FileSystem.GetFiles(MP3Path, srch, "*.mp3")
@@ -345,7 +345,7 @@ Public Class Start
             For ii As Integer = 0 To ListBox1.Items.Count - 1
                 ' Names are compared after proper-casing, so "bob" and "BOB" both clash with
                 ' "Bob".
-                If ListBox1.Items(ii.ToString) = StrConv(TextBox5.Text, VbStrConv.ProperCase) Then
+                If ListBox1.Items(ii) = StrConv(TextBox5.Text, VbStrConv.ProperCase) Then
                     MsgBox("Player or Team " & StrConv(TextBox5.Text, VbStrConv.ProperCase) & " already in use!", MsgBoxStyle.Exclamation, "Duplicate Player / Team Name")
                     TextBox5.Text = ""
                     TextBox5.Focus()
