@@ -42,17 +42,17 @@ Public Class Start
         GetQuestions()
         ReDim Preserve Questions(2, mp3goodcnt - 1) 'Tidy up
         Me.Text = "MP3 Quiz"
-        Dim testme As String
+        Dim questions_each As String
         'For Not enough solid MP3s
         If (Questions.Length / 3) < questions_and_answers Then
             ' Whole questions per player the good tracks allow: 30 tracks for 2 players is 30 / 4
             ' / 2 = 3.75, shown as 3.
-            testme = ((Questions.Length / 3) / 4 / (Team.Length / 3)).ToString(Globalization.CultureInfo.InvariantCulture)
+            questions_each = ((Questions.Length / 3) / 4 / (Team.Length / 3)).ToString(Globalization.CultureInfo.InvariantCulture)
             ' Drops everything after the decimal point.
-            If testme.Contains(".") Then : testme = Mid(testme, 1, InStr(1, testme, ".", CompareMethod.Text) - 1) : End If
+            If questions_each.Contains(".") Then : questions_each = Mid(questions_each, 1, InStr(1, questions_each, ".", CompareMethod.Text) - 1) : End If
             Dim alertmsg As String = ""
             alertmsg = "Not enough MP3's could be found with valid ARTIST & TITLE tags."
-            alertmsg += vbCrLf & vbCrLf & "You currently only have enough valid MP3's to play " & testme & " questions each for" _
+            alertmsg += vbCrLf & vbCrLf & "You currently only have enough valid MP3's to play " & questions_each & " questions each for" _
             & " the " & Team.Length / 3 & " players you have added."
             alertmsg += " Reduce the number of players or the number of questions per player."
             alertmsg += vbCrLf & vbCrLf & "Ensure you have SET the correct PATH to where the MP3's are on your hard disk drive within OPTIONS."
