@@ -104,13 +104,13 @@ Public Class Start
         For bb = 0 To foundcnt - 1
             initialmp3array.Add(bb)
         Next
-        Dim mp3rande As New Random
+        Dim mp3random As New Random
         Dim thismp3key As Integer
         Dim lt As Integer
         ' Draws each index without replacement, so every file appears exactly once in random
         ' order.
         For lt = 0 To foundcnt - 1
-            thismp3key = mp3rande.Next(0, initialmp3array.Count)
+            thismp3key = mp3random.Next(0, initialmp3array.Count)
             array_as_item(lt) = CInt(initialmp3array(thismp3key))
             initialmp3array.RemoveAt(thismp3key)
         Next
